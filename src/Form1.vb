@@ -1,0 +1,108 @@
+Imports System.IO
+Partial Public Class Form1
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browse.Click
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
+            filePath.Text = OpenFileDialog1.FileName
+        End If
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        status.Text = "Ready!"
+
+    End Sub
+    ''' <summary>
+    ''' Returns the trimmed text between the first "first" at or after offset and the next "last".
+    ''' Mid is 1-based, hence pos1 + 1. Example: "&lt;String id&gt;Hi&lt;/String&gt;" with "&gt;"
+    ''' gives pos1 11 and "Hi".
+    ''' </summary>
+    Function midReturn(ByRef total As String, ByVal first As String, ByVal last As String, ByVal offset As Integer)
+        Dim pos1 As Integer = total.IndexOf(first, offset) + first.Length
+        Return Trim(Mid(total, pos1 + 1, total.Substring(pos1).IndexOf(last)))
+    End Function
+    Function countLines(ByVal stringa As String) As Integer
+
+
+        Return stringa.Split(Environment.NewLine).Length
+
+    End Function
+    Dim Result As String
+    Private Sub trans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trans.Click
+
+        If sourceLanguage.SelectedIndex = -1 Or destLanguage.SelectedIndex = -1 Then
+            MsgBox("First select source and dest language")
+            Exit Sub
+        End If
+
+        If filePath.Text = "" Then
+            MsgBox("Start selecting the file to translate")
+            Exit Sub
+        End If
+
+        Dim total As String
+        Dim sentence As String = ""
+
+        Try
+            Using stream As StreamReader = New StreamReader(filePath.Text)
+
+                total = stream.ReadToEnd
+                stream.Close()
+            End Using
+            Dim pos As Integer = 0
+            Dim offset As Integer = 0
+            Dim counter As Integer = 0
+
+            While pos < total.Length - 1
+
+                pos = total.IndexOf(beginTag.Text, pos)
+
+                If pos = -1 Then Exit While
+
+                pos += beginTag.Text.Length
+
+                offset = total.IndexOf(startTag.Text, pos) + startTag.Text.Length
+
+                sentence = CStr(midReturn(total, startTag.Text, stopTag.Text, pos))
+
+
+                Dim translated_sentence As String = translateSentence(sentence)
+
+                If translated_sentence = "zendetorError" Then
+                    MsgBox("process aborted by user")
+                    Exit Sub
+                End If
+                ' offset is the 0-based index just past startTag, so the head keeps startTag and
+                ' the tail starts at stopTag. The untrimmed text between them is what gets
+                ' replaced.
+                total = Mid(total, 1, offset) & translated_sentence & Mid(total, total.IndexOf(stopTag.Text, offset) + 1)
+
+                counter += 1
+                status.Text = "Processed " & pos & " characters of " & total.Length & " total"
+                ' DoEvents repaints the status and also lets other clicks run mid-loop.
+                Application.DoEvents()
+
+            End While
+
+        Catch ex As Exception
+            ' A missing stopTag gives Mid a negative length, which throws here, and no output file
+            ' is written.
+            status.Text = "May be tag was not found. Raw Error: " & ex.Message
+            Exit Sub
+        End Try
+
+        Using writer As StreamWriter = New StreamWriter(filePath.Text + "_new")
+            ' WriteLine adds a line break after the content.
+            writer.WriteLine(total)
+            writer.Close()
+        End Using
+        MsgBox("File saved in the same folder, adding the tag _NEW at the end of the file name." & vbCrLf & "Now you just need to backup the old file and rename the new file with its original name")
+        status.Text = "Ready!"
+
+
+    End Sub
+
+
+    Private Sub sourceLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sourceLanguage.SelectedIndexChanged
+
+    End Sub
+End Class
