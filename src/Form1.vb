@@ -101,6 +101,25 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Asks the translation service named by the "translateUrl" setting for the sentence in the
+    ''' chosen languages. Returns "zendetorError" when the user cancels after an error.
+    ''' </summary>
+    Function translateSentence(ByVal sentence As String) As String
+        Dim url As String = ConfigurationManager.AppSettings("translateUrl") & "&q=" & Uri.EscapeDataString(sentence) & _
+            "&source=" & sourceLanguage.Text.Split(" "c)(0) & "&target=" & destLanguage.Text.Split(" "c)(0) & "&format=text"
+        Do
+            Try
+                Using client As New WebClient
+                    client.Encoding = System.Text.Encoding.UTF8
+                    Dim answer As Object = New JavaScriptSerializer().DeserializeObject(client.DownloadString(url))
+                    Return answer("data")("translations")(0)("translatedText")
+                End Using
+            Catch ex As Exception
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel) = MsgBoxResult.Cancel Then Return "zendetorError"
+            End Try
+        Loop
+    End Function
 
     Private Sub sourceLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sourceLanguage.SelectedIndexChanged
 
