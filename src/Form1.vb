@@ -41,6 +41,11 @@ Partial Public Class Form1
 
         Dim total As String
         Dim sentence As String = ""
+        ' The loop reads the path, tags and languages as it goes, so they and Translate stay
+        ' disabled until it ends.
+        For Each input As Control In Controls
+            If input IsNot StatusStrip1 Then input.Enabled = False
+        Next
 
         Try
             Using stream As StreamReader = New StreamReader(filePath.Text)
@@ -78,7 +83,7 @@ Partial Public Class Form1
 
                 counter += 1
                 status.Text = "Processed " & pos & " characters of " & total.Length & " total"
-                ' DoEvents repaints the status and also lets other clicks run mid-loop.
+                ' DoEvents repaints the status.
                 Application.DoEvents()
 
             End While
@@ -88,11 +93,14 @@ Partial Public Class Form1
             ' is written.
             status.Text = "May be tag was not found. Raw Error: " & ex.Message
             Exit Sub
+        Finally
+            For Each input As Control In Controls
+                input.Enabled = True
+            Next
         End Try
 
         Using writer As StreamWriter = New StreamWriter(filePath.Text + "_new")
-            ' WriteLine adds a line break after the content.
-            writer.WriteLine(total)
+            writer.Write(total)
             writer.Close()
         End Using
         MsgBox("File saved in the same folder, adding the tag _NEW at the end of the file name." & vbCrLf & "Now you just need to backup the old file and rename the new file with its original name")

@@ -107,14 +107,17 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TranslateWritesTheTranslatedCopy()
-        AnswerMessages("OK")
+        ' A second click on Translate while the first run is going must start no second run and box.
+        AnswerMessages("OK", "OK")
+        form.BeginInvoke(New Action(AddressOf form.trans.PerformClick))
         Translate("<Strings>" & vbLf & "  <String id=""a"">Hello</String>" & vbLf & _
                   "  <String id=""b"">Say ""café"" & C:\dir</String>" & vbLf & "</Strings>")
         Assert.StartsWith("File saved", messages.Single())
         Assert.Equal("<Strings>" & vbLf & "  <String id=""a"">[en>it] Hello</String>" & vbLf & _
-                     "  <String id=""b"">[en>it] Say ""café"" & C:\dir</String>" & vbLf & "</Strings>" & Environment.NewLine,
+                     "  <String id=""b"">[en>it] Say ""café"" & C:\dir</String>" & vbLf & "</Strings>",
                      File.ReadAllText(localeFile & "_new"))
         Assert.Equal("Ready!", form.status.Text)
+        Assert.True(form.trans.Enabled)
     End Sub
 
     <Fact>
