@@ -1,7 +1,7 @@
 Imports System.IO
 Partial Public Class Form1
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browse.Click
+    Private Sub browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browse.Click
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             filePath.Text = OpenFileDialog1.FileName
         End If
