@@ -67,7 +67,7 @@ Partial Public Class Form1
 
                 offset = total.IndexOf(startTag.Text, pos) + startTag.Text.Length
 
-                sentence = CStr(midReturn(total, startTag.Text, stopTag.Text, pos))
+                sentence = midReturn(total, startTag.Text, stopTag.Text, pos)
 
 
                 Dim translated_sentence As String = translateSentence(sentence)
